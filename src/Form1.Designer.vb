@@ -630,6 +630,7 @@ Partial Class Form1
         'ListBox2
         '
         Me.ListBox2.FormattingEnabled = True
+        Me.ListBox2.DisplayMember = "Name"
         Me.ListBox2.ItemHeight = 12
         Me.ListBox2.Location = New System.Drawing.Point(4, 200)
         Me.ListBox2.Name = "ListBox2"
@@ -759,6 +760,7 @@ Partial Class Form1
         'ListBox3
         '
         Me.ListBox3.FormattingEnabled = True
+        Me.ListBox3.DisplayMember = "Name"
         Me.ListBox3.ItemHeight = 12
         Me.ListBox3.Location = New System.Drawing.Point(4, 200)
         Me.ListBox3.Name = "ListBox3"

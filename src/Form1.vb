@@ -7,21 +7,21 @@ Public Class Form1
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
 
-        Bt_sport.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\p_off.gif")
-        PB03.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\10n.gif")
-        PB02.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\10n.gif")
-        PB01.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\100.gif")
-        PB00.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\t.gif")
+        Bt_sport.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/p_off.gif")
+        PB03.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/10n.gif")
+        PB02.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/10n.gif")
+        PB01.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/100.gif")
+        PB00.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/t.gif")
 
-        PB_F.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\F_ON.gif")
-        PB_R.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\R_OFF.gif")
+        PB_F.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/F_ON.gif")
+        PB_R.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/R_OFF.gif")
 
-        Bt_PP.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\p.gif")
-        BT_PS.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\s.gif")
-        Bt_PA.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\st_off.gif")
-        Bt_PA2.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\st_clr.gif")
+        Bt_PP.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/p.gif")
+        BT_PS.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/s.gif")
+        Bt_PA.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/st_off.gif")
+        Bt_PA2.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/st_clr.gif")
 
-        Bt_PA3.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\U_F.gif")
+        Bt_PA3.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/U_F.gif")
 
         ' Tick handlers convert these labels to numbers, so their non-numeric designer text is
         ' replaced with 0 first.
@@ -62,16 +62,16 @@ Public Class Form1
 
         Timer1.Enabled = True
 
-        Pa1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\M_F.gif")
-        Pa2.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\K_F.gif")
-        Pa3.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\S_F.gif")
-        Pa4.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\G_F.gif")
-        Pa5.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\ST_F.gif")
-        Pb1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\M_F.gif")
-        Pb2.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\K_F.gif")
-        Pb3.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\S_F.gif")
-        Pb4.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\G_F.gif")
-        Pb5.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\ST_F.gif")
+        Pa1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/M_F.gif")
+        Pa2.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/K_F.gif")
+        Pa3.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/S_F.gif")
+        Pa4.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/G_F.gif")
+        Pa5.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/ST_F.gif")
+        Pb1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/M_F.gif")
+        Pb2.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/K_F.gif")
+        Pb3.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/S_F.gif")
+        Pb4.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/G_F.gif")
+        Pb5.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/ST_F.gif")
 
 
     End Sub
@@ -93,14 +93,14 @@ Public Class Form1
         If Lb_FR.Text = 0 Then
 
             Lb_FR.Text = 1
-            PB_F.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\F_OFF.gif")
-            PB_R.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\R_ON.gif")
+            PB_F.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/F_OFF.gif")
+            PB_R.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/R_ON.gif")
 
         Else
 
             Lb_FR.Text = 0
-            PB_F.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\F_ON.gif")
-            PB_R.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\R_OFF.gif")
+            PB_F.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/F_ON.gif")
+            PB_R.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/R_OFF.gif")
 
         End If
 
@@ -328,13 +328,13 @@ Public Class Form1
 
                 Catch ex As Exception
                     MessageBox.Show(ex.Message, "エラー")
-                    Bt_sport.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\p_off.gif")
+                    Bt_sport.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/p_off.gif")
 
                 End Try
 
             ElseIf SerialPort1.IsOpen = True Then
 
-                Bt_sport.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\p_off.gif")
+                Bt_sport.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/p_off.gif")
 
                 Try
                     SerialPort1.Close()
@@ -482,19 +482,19 @@ Public Class Form1
         B2 = digits.Substring(1, 1)
         B3 = digits.Substring(0, 1)
 
-        B21 = "\images\100.gif"
-        B22 = "\images\101.gif"
-        B23 = "\images\102.gif"
+        B21 = "/images/100.gif"
+        B22 = "/images/101.gif"
+        B23 = "/images/102.gif"
 
-        Dim B24 As String = "\images\103.gif"
-        Dim B25 As String = "\images\104.gif"
-        Dim B26 As String = "\images\105.gif"
-        Dim B27 As String = "\images\106.gif"
-        Dim B28 As String = "\images\107.gif"
-        Dim B29 As String = "\images\108.gif"
-        Dim B30 As String = "\images\109.gif"
+        Dim B24 As String = "/images/103.gif"
+        Dim B25 As String = "/images/104.gif"
+        Dim B26 As String = "/images/105.gif"
+        Dim B27 As String = "/images/106.gif"
+        Dim B28 As String = "/images/107.gif"
+        Dim B29 As String = "/images/108.gif"
+        Dim B30 As String = "/images/109.gif"
 
-        Dim B11 As String = "\images\10n.gif"
+        Dim B11 As String = "/images/10n.gif"
 
         If B1 = 0 Then
             PB01.Image = System.Drawing.Image.FromFile(Application.StartupPath & B21)
@@ -687,7 +687,7 @@ Public Class Form1
 
 
             Timer3.Enabled = False
-            Bt_sport.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\p_off.gif")
+            Bt_sport.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/p_off.gif")
 
             Try
                 SerialPort1.Close()
@@ -703,7 +703,7 @@ Public Class Form1
 
         ElseIf Lb_com4.Text = 1 Then
 
-            Bt_sport.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\p_on.gif")
+            Bt_sport.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/p_on.gif")
 
             Timer3.Enabled = False
 
@@ -772,10 +772,10 @@ Public Class Form1
 
         End If
 
-        ' The file path is built by prefixing MP3\ to the item's displayed text.
+        ' The file path is built by prefixing MP3/ to the item's displayed text.
         Dim fileName2 As String = ListBox2.Text
 
-        Dim fileName As String = "MP3\" & fileName2
+        Dim fileName As String = "MP3/" & fileName2
 
 
         Dim sCmd As String = "open " & """" & fileName & """" & " alias " & aliasName
@@ -803,7 +803,7 @@ Public Class Form1
         End If
 
         Dim fileName2 As String = ListBox3.Text
-        Dim fileName As String = "MP3\" & fileName2
+        Dim fileName As String = "MP3/" & fileName2
 
         Dim sCmd As String = "open " & """" & fileName & """" & " alias " & aliasName
 
@@ -836,7 +836,7 @@ Public Class Form1
 
         Call 音楽停止()
 
-        Bt_PA.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\st_off.gif")
+        Bt_PA.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/st_off.gif")
         Timer5.Enabled = False
         Timer1.Enabled = True
 
@@ -1203,7 +1203,7 @@ Public Class Form1
                 '区間１
 
                 Dim fileName2 As String = ListBox2.Text
-                Dim fileName As String = "MP3\" & fileName2
+                Dim fileName As String = "MP3/" & fileName2
 
                 Dim fi As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(fileName)
 
@@ -1231,7 +1231,7 @@ Public Class Form1
             Else
 
                 Dim fileName2 As String = ListBox3.Text
-                Dim fileName As String = "MP3\" & fileName2
+                Dim fileName As String = "MP3/" & fileName2
 
                 Dim fi As System.IO.FileInfo = My.Computer.FileSystem.GetFileInfo(fileName)
 
@@ -1270,7 +1270,7 @@ Public Class Form1
             Timer5.Interval = 100
             Timer5.Enabled = True
 
-            Bt_PA.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\st_on.gif")
+            Bt_PA.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/st_on.gif")
 
 
         End If
@@ -1291,8 +1291,8 @@ Public Class Form1
         '区間２
         If Lb_PF1.Text = 9 Then
 
-            Pb4.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\G_F.gif")
-            Pb5.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\ST_N.gif")
+            Pb4.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/G_F.gif")
+            Pb5.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/ST_N.gif")
 
             ' Lb_PA2 is the one tick counter shared by every phase, and each transition zeroes it.
             ' The comparison comes before the increment, so with Lb_AU2_2 = 10 the phase ends on
@@ -1311,15 +1311,15 @@ Public Class Form1
 
                         Lb_FR.Text = 0
 
-                        PB_F.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\F_ON.gif")
-                        PB_R.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\R_OFF.gif")
+                        PB_F.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/F_ON.gif")
+                        PB_R.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/R_OFF.gif")
 
 
                     ElseIf Lb_FR.Text = 0 Then
 
                         Lb_FR.Text = 1
-                        PB_F.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\F_OFF.gif")
-                        PB_R.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\R_ON.gif")
+                        PB_F.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/F_OFF.gif")
+                        PB_R.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/R_ON.gif")
 
                     End If
 
@@ -1340,8 +1340,8 @@ Public Class Form1
 
         If Lb_PF1.Text = 8 Then
 
-            Pb3.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\S_F.gif")
-            Pb4.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\G_N.gif")
+            Pb3.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/S_F.gif")
+            Pb4.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/G_N.gif")
 
             '区間２減速
             減速()
@@ -1349,8 +1349,8 @@ Public Class Form1
 
         If Lb_PF1.Text = 7 Then
 
-            Pb3.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\S_N.gif")
-            Pb2.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\K_F.gif")
+            Pb3.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/S_N.gif")
+            Pb2.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/K_F.gif")
 
             '区間２強度
             If Lb_AU2_1.Text = Lb_PA2.Text Then
@@ -1372,8 +1372,8 @@ Public Class Form1
 
         If Lb_PF1.Text = 6 Then
 
-            Pb1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\M_F.gif")
-            Pb2.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\K_N.gif")
+            Pb1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/M_F.gif")
+            Pb2.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/K_N.gif")
 
             '区間２ 加速
             加速()
@@ -1382,8 +1382,8 @@ Public Class Form1
 
         If Lb_PF1.Text = 5 Then
 
-            Pa5.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\ST_F.gif")
-            Pb1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\M_N.gif")
+            Pa5.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/ST_F.gif")
+            Pb1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/M_N.gif")
 
 
 
@@ -1419,8 +1419,8 @@ Public Class Form1
 
         If Lb_PF1.Text = 4 Then
 
-            Pa4.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\G_F.gif")
-            Pa5.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\ST_N.gif")
+            Pa4.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/G_F.gif")
+            Pa5.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/ST_N.gif")
 
             If Lb_AU1_2.Text = Lb_PA2.Text Then
 
@@ -1433,14 +1433,14 @@ Public Class Form1
                     If Lb_FR.Text = 1 Then
 
                         Lb_FR.Text = 0
-                        PB_F.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\F_ON.gif")
-                        PB_R.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\R_OFF.gif")
+                        PB_F.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/F_ON.gif")
+                        PB_R.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/R_OFF.gif")
 
                     ElseIf Lb_FR.Text = 0 Then
 
                         Lb_FR.Text = 1
-                        PB_F.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\F_OFF.gif")
-                        PB_R.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\R_ON.gif")
+                        PB_F.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/F_OFF.gif")
+                        PB_R.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/R_ON.gif")
 
                     End If
 
@@ -1461,8 +1461,8 @@ Public Class Form1
 
         If Lb_PF1.Text = 3 Then
 
-            Pa3.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\S_F.gif")
-            Pa4.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\G_N.gif")
+            Pa3.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/S_F.gif")
+            Pa4.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/G_N.gif")
 
             '区間１減速
             減速()
@@ -1470,8 +1470,8 @@ Public Class Form1
 
         If Lb_PF1.Text = 2 Then
 
-            Pa3.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\S_N.gif")
-            Pa2.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\K_F.gif")
+            Pa3.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/S_N.gif")
+            Pa2.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/K_F.gif")
 
             '区間１強度
             If Lb_AU1_1.Text = Lb_PA2.Text Then
@@ -1493,8 +1493,8 @@ Public Class Form1
 
         If Lb_PF1.Text = 1 Then
 
-            Pa1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\M_F.gif")
-            Pa2.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\K_N.gif")
+            Pa1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/M_F.gif")
+            Pa2.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/K_N.gif")
 
             '区間１ 加速
             加速()
@@ -1504,8 +1504,8 @@ Public Class Form1
         ' Phase 0 also clears section 2's last indicator because phase 10 returns here.
         If Lb_PF1.Text = 0 Then
 
-            Pb5.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\ST_F.gif")
-            Pa1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\M_N.gif")
+            Pb5.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/ST_F.gif")
+            Pa1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/M_N.gif")
 
             If Lb_MF1.Text = 0 Then
                 Call 音楽１再生()
@@ -1547,16 +1547,16 @@ Public Class Form1
 
     Private Sub L_CLR()
 
-        Pa1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\M_F.gif")
-        Pa2.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\K_F.gif")
-        Pa3.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\S_F.gif")
-        Pa4.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\G_F.gif")
-        Pa5.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\ST_F.gif")
-        Pb1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\M_F.gif")
-        Pb2.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\K_F.gif")
-        Pb3.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\S_F.gif")
-        Pb4.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\G_F.gif")
-        Pb5.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\ST_F.gif")
+        Pa1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/M_F.gif")
+        Pa2.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/K_F.gif")
+        Pa3.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/S_F.gif")
+        Pa4.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/G_F.gif")
+        Pa5.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/ST_F.gif")
+        Pb1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/M_F.gif")
+        Pb2.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/K_F.gif")
+        Pb3.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/S_F.gif")
+        Pb4.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/G_F.gif")
+        Pb5.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/ST_F.gif")
 
     End Sub
 
@@ -1567,7 +1567,7 @@ Public Class Form1
 
         Call L_CLR()
 
-        Bt_PA.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\st_off.gif")
+        Bt_PA.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/st_off.gif")
 
         Lb1_a.Text = 0
 
@@ -1590,13 +1590,13 @@ Public Class Form1
 
             Lb_PU1.Text = 1
 
-            Bt_PA3.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\U_N.gif")
+            Bt_PA3.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/U_N.gif")
 
         ElseIf Lb_PU1.Text = 1 Then
 
             Lb_PU1.Text = 0
 
-            Bt_PA3.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\images\U_F.gif")
+            Bt_PA3.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/U_F.gif")
 
         End If
 
