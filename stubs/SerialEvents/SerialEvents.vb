@@ -1,12 +1,13 @@
-Imports System.IO.Ports
-Imports System.Reflection
-Imports System.Threading
-
 ' Stand-in for SerialPort.DataReceived, which Mono never raises: a background thread raises it,
 ' about every 10 ms, for each SerialPort held in a field of the program's open forms that has
 ' bytes to read, as .NET Framework does on a worker thread. Started on its own by the tests, or
 ' as the launcher that then runs WindowsApplication1.exe in the same process; it sits in the
 ' program's folder, because Mono takes Application.StartupPath from the exe it was started with.
+
+Imports System.IO.Ports
+Imports System.Reflection
+Imports System.Threading
+
 Public Module DataReceivedRaiser
 
     Private ReadOnly Instance As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
