@@ -10,6 +10,7 @@ Public Module Harness
 
     Private ReadOnly Hidden As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
     Private raiserStarted As Boolean
+    Private ReadOnly shown As New List(Of String)
 
     ' Mono takes Application.StartupPath from the command line, which names the test host, so it
     ' is pointed at the program beside the tests, where its images and MP3 folder are.
@@ -42,6 +43,16 @@ Public Module Harness
             raiserStarted = True
         End If
         Dim form As New Form1()
+        ' Message boxes are modal under Mono too: each is noted and closed, so that none stops a run.
+        Dim closer As New Timer With {.Interval = 50, .Enabled = True}
+        AddHandler closer.Tick,
+            Sub()
+                For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToArray()
+                    shown.Add(box.Text & ": " & CStr(box.GetType().GetField("msgbox_text", Hidden).GetValue(box)))
+                    box.Close()
+                Next
+            End Sub
+        AddHandler form.Disposed, Sub() closer.Dispose()
         form.Show()
         Application.DoEvents()
         Return form
@@ -67,20 +78,10 @@ Public Module Harness
         Return condition()
     End Function
 
-    ''' <summary>Runs the action, closing each message box it opens; returns them as "caption: text".</summary>
+    ''' <summary>Runs the action and returns the message boxes it opened as "caption: text".</summary>
     Public Function Messages(action As Action) As String
-        Dim shown As New List(Of String)
-        Dim closer As New Timer With {.Interval = 50}
-        AddHandler closer.Tick,
-            Sub()
-                For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToArray()
-                    shown.Add(box.Text & ": " & CStr(box.GetType().GetField("msgbox_text", Hidden).GetValue(box)))
-                    box.Close()
-                Next
-            End Sub
-        closer.Start()
+        shown.Clear()
         action()
-        closer.Dispose()
         Return String.Join(" / ", shown)
     End Function
 
@@ -175,7 +176,7 @@ Public Class Board
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Process.Start("kill", CStr(socat.Id)).WaitForExit()
-        socat.WaitForExit()
+        If Not socat.WaitForExit(5000) Then socat.Kill()
     End Sub
 
 End Class
