@@ -90,15 +90,19 @@ Public Module Harness
     ''' so that frames are sent only by the ticks a test raises.
     ''' </summary>
     Public Sub Connect(form As Form1, board As Board)
-        Tick(form.Timer2)
-        form.ListBox1.SelectedItem = Board.Port
-        Mouse(form.ListBox1, "OnMouseClick")
-        form.Bt_sport.PerformClick()
+        ClickThePortAndPressConnect(form)
         Assert.Equal({251}, board.Take(1))
         board.Send(180)
         Assert.True(PumpUntil(Function() Not form.Timer3.Enabled))
         form.Timer1.Enabled = False
         board.Clear()
+    End Sub
+
+    Public Sub ClickThePortAndPressConnect(form As Form1)
+        Tick(form.Timer2)
+        form.ListBox1.SelectedItem = Board.Port
+        Mouse(form.ListBox1, "OnMouseClick")
+        form.Bt_sport.PerformClick()
     End Sub
 
     ''' <summary>Sets the automatic-mode fields: both sections without music.</summary>

@@ -37,10 +37,7 @@ Public Class RuleTests
         Using form = Open()
             Assert.Equal("COMポートエラー: 接続先がありません", Messages(AddressOf form.Bt_sport.PerformClick))
             Using board As New Board()
-                Tick(form.Timer2)
-                form.ListBox1.SelectedItem = Board.Port
-                Mouse(form.ListBox1, "OnMouseClick")
-                form.Bt_sport.PerformClick()
+                ClickThePortAndPressConnect(form)
                 Assert.True(form.SerialPort1.IsOpen)
                 Assert.Equal("接続エラー: パワー基板と通信確認ができませんでした", Messages(Sub() Tick(form.Timer3, 20)))
                 Assert.Equal({251}, board.Take(1))
