@@ -341,6 +341,7 @@ Public Class Form1
                     Tx_com1.Text = ""
                     Tx_TB2.Text = "0Hz"
                     Lb_Tx1a.Text = 0
+                    Lb_com4.Text = 0
 
                     Exit Try
 

@@ -40,6 +40,10 @@ Public Class JobTests
             form.Bt_sport.PerformClick()
             Assert.False(form.SerialPort1.IsOpen)
             Assert.Equal({"", "0Hz"}, {form.Tx_com1.Text, form.Tx_TB2.Text})
+            ' Connecting again waits for the handshake: the first byte out is 251, not a frame.
+            ClickThePortAndPressConnect(form)
+            Tick(form.Timer1)
+            Assert.Equal({251}, board.Take(1))
         End Using
     End Sub
 
