@@ -148,8 +148,8 @@ Public Class Form1
 
     ''' <summary>
     ''' Validates the step (TB_Z0) and the brake floor (TB_Z1) and copies them into Lb_Z0 and Lb_Z1
-    ''' for Timer1. Non-numeric input resets both to 2 and 0. A Z0 above 10 becomes 2, and a Z1
-    ''' above 50 becomes 0; no lower bound is checked.
+    ''' for Timer1. Non-numeric input resets both to 2 and 0. A Z0 below 0 or above 10 becomes 2,
+    ''' and a Z1 below 0 or above 50 becomes 0.
     ''' </summary>
     Public Sub Z()
 
@@ -176,7 +176,7 @@ Public Class Form1
 
         End Try
 
-        If Z0 <= 10 Then
+        If Z0 >= 0 And Z0 <= 10 Then
 
         Else
 
@@ -186,7 +186,7 @@ Public Class Form1
 
         End If
 
-        If Z1 <= 50 Then
+        If Z1 >= 0 And Z1 <= 50 Then
 
         Else
 
@@ -327,6 +327,7 @@ Public Class Form1
                     Tx_com1.Text = Lb_com3.Text & " に接続中"
 
                 Catch ex As Exception
+                    Timer3.Enabled = False
                     MessageBox.Show(ex.Message, "エラー")
                     Bt_sport.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/p_off.gif")
 
@@ -473,6 +474,8 @@ Public Class Form1
     Sub デジタル表示()
 
         Dim digits As String = Lb1_a.Text
+        ' Every digit is replaced below, so the images shown until now are disposed at the end.
+        Dim oldImages() As Image = {PB01.Image, PB02.Image, PB03.Image}
 
         digits = digits.PadLeft(3, "0"c)
 
@@ -570,6 +573,10 @@ Public Class Form1
         ElseIf B3 = 9 Then
             PB03.Image = System.Drawing.Image.FromFile(Application.StartupPath & B30)
         End If
+
+        For Each oldImage As Image In oldImages
+            oldImage.Dispose()
+        Next
 
     End Sub
 
@@ -933,7 +940,7 @@ Public Class Form1
         End Try
 
         ' An out-of-range value falls back to the same default as a parse failure.
-        If PB01 > 50 Then
+        If PB01 < 0 Or PB01 > 50 Then
 
 
             PB01 = 0
@@ -952,7 +959,7 @@ Public Class Form1
 
         End If
 
-        If PB03 > 100 Then
+        If PB03 < 0 Or PB03 > 100 Then
 
 
             PB03 = 1
@@ -1070,7 +1077,8 @@ Public Class Form1
 
     ''' <summary>
     ''' Mirror of 加速. It lowers Lb1_a by 1 toward the lower limit Lb_PB1 at the same rate and
-    ''' advances the phase from 3 to 4 or from 8 to 9.
+    ''' advances the phase from 3 to 4 or from 8 to 9; at the limit it takes no step, so the power
+    ''' never goes below it.
     ''' </summary>
     Private Sub 減速()
 
@@ -1080,7 +1088,7 @@ Public Class Form1
 
         If Lb_PB3.Text = 0 Then
 
-            If PB11 < PB21 Then
+            If PB11 <= PB21 Then
 
                 Lb_powS.Text = 0
 
@@ -1121,7 +1129,7 @@ Public Class Form1
 
                 PB01 = 0
 
-                If PB11 < PB21 Then      '最下限より下にいったとき
+                If PB11 <= PB21 Then      '最下限以下のとき
 
 
                     Lb_powS.Text = 0

@@ -61,7 +61,7 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub ZResetsANonNumericStepAndOverBoundValues()
+    Public Sub ZResetsANonNumericStepAndOutOfBoundValues()
         Using form = Open()
             form.TB_Z0.Text = "x"
             form.TB_Z1.Text = "30"
@@ -75,6 +75,11 @@ Public Class JobTests
             form.TB_Z1.Text = "51"
             Mouse(form.Bt_powU, "OnMouseDown")
             Assert.Equal({"10", "0", "0"}, {form.Lb_Z0.Text, form.Lb_Z1.Text, form.TB_Z1.Text})
+            ' A negative step or floor would drive the power below 0, which no frame can carry.
+            form.TB_Z0.Text = "-2"
+            form.TB_Z1.Text = "-5"
+            Mouse(form.Bt_powD, "OnMouseDown")
+            Assert.Equal({"2", "0"}, {form.Lb_Z0.Text, form.Lb_Z1.Text})
         End Using
     End Sub
 

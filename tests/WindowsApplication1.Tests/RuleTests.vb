@@ -58,6 +58,10 @@ Public Class RuleTests
             Fields(form, "51", "101", "101")
             form.Bt_PA.PerformClick()
             Assert.Equal({"0", "50", "1"}, {form.Lb_PB1.Text, form.Lb_PB2.Text, form.Lb_PB3.Text})
+            form.Bt_PA2.PerformClick()
+            Fields(form, "-1", "50", "-1")
+            form.Bt_PA.PerformClick()
+            Assert.Equal({"0", "50", "1"}, {form.Lb_PB1.Text, form.Lb_PB2.Text, form.Lb_PB3.Text})
         End Using
     End Sub
 
@@ -70,7 +74,8 @@ Public Class RuleTests
             form.Bt_PA2.PerformClick()
             Fields(form, "30", "20", "0")
             form.Bt_PA.PerformClick()
-            Assert.Equal("30/1 30/2 30/3 29/3 29/4", Run(form, 5))
+            ' Braking that starts at the lower limit ends there, not a step below it.
+            Assert.Equal("30/1 30/2 30/3 30/4", Run(form, 4))
         End Using
     End Sub
 
