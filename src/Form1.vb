@@ -310,7 +310,7 @@ Public Class Form1
             If SerialPort1.IsOpen = False Then
 
                 SerialPort1.PortName = Lb_com3.Text
-                SerialPort1.BaudRate = "9600"
+                SerialPort1.BaudRate = 9600
                 SerialPort1.Parity = IO.Ports.Parity.None
 
                 Timer3.Enabled = True
@@ -344,8 +344,6 @@ Public Class Form1
                     Lb_Tx1a.Text = 0
                     Lb_com4.Text = 0
 
-                    Exit Try
-
                 Catch ex As Exception
 
                     MessageBox.Show(ex.Message, "エラー")
@@ -362,7 +360,6 @@ Public Class Form1
     Private Sub ListBox1_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListBox1.MouseClick
 
         Lb_com3.Text = ListBox1.Text
-        Dim COMset As String = Lb_com3.Text
 
     End Sub
 
@@ -419,16 +416,7 @@ Public Class Form1
 
         Dim powData As Byte = Lb1_a.Text
         Dim barData As Byte = Lb_TB1.Text
-
-        Dim frData(7) As Byte
-
-        frData(0) = CByte(Lb_FR.Text)
-
-        ' The direction value is padded to eight binary digits and parsed in base 2; "00000001"
-        ' gives 1.
-        Dim c1 As String = "0000000" & frData(0)
-
-        Dim frByte As Byte = Convert.ToUInt32(c1, 2)
+        Dim frByte As Byte = Lb_FR.Text
 
 
         If SerialPort1.IsOpen = True Then
@@ -439,22 +427,15 @@ Public Class Form1
 
                     SerialPort1.Parity = IO.Ports.Parity.None
                     Dim aa(3) As Byte
-                    aa(0) = CByte(250)
-                    '250
-                    aa(1) = CByte(powData)
-                    aa(2) = CByte(barData)
-                    aa(3) = CByte(frByte)
-
-                    Dim Tx As Byte() = aa
-                    Dim TxOffset As Integer = 0
-                    Dim TxCount As Integer = Tx.Length
+                    aa(0) = 250
+                    aa(1) = powData
+                    aa(2) = barData
+                    aa(3) = frByte
 
                     ' Write errors are dropped. Timer1 or Timer5, whichever is running, sends a
                     ' fresh frame on its next tick.
-                    SerialPort1.Write(Tx, TxOffset, TxCount)
+                    SerialPort1.Write(aa, 0, aa.Length)
 
-
-                    Exit Try
 
                 Catch ex As Exception
 
@@ -605,8 +586,6 @@ Public Class Form1
                 Invoke(func, New Object() {rxBuf(i)})
             Next
 
-            Exit Try
-
         Catch ex As Exception
 
             '例外が起きた時に実行されます
@@ -678,13 +657,9 @@ Public Class Form1
 
                 SerialPort1.Parity = IO.Ports.Parity.None
                 Dim aa(0) As Byte
-                aa(0) = CByte(251)
+                aa(0) = 251
 
-                Dim Tx As Byte() = aa
-                Dim TxOffset As Integer = 0
-                Dim TxCount As Integer = Tx.Length
-
-                SerialPort1.Write(Tx, TxOffset, TxCount)
+                SerialPort1.Write(aa, 0, aa.Length)
 
             Catch ex As Exception
 
@@ -727,9 +702,8 @@ Public Class Form1
     Private Sub Timer4_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer4.Tick
 
         Dim A1 As String = TrackBar1.Value.ToString
-        Dim B1 As Integer = TrackBar1.Value.ToString
 
-        Lb_TB1.Text = B1
+        Lb_TB1.Text = TrackBar1.Value
 
         A1 = A1.PadLeft(3, "0"c)
         Tx_TB1.Text = "バー数値 = " & A1
