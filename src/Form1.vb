@@ -836,9 +836,9 @@ Public Class Form1
     Private Sub 入力値検査()
 
 
-        Dim PB01 As Integer = 0
-        Dim PB02 As Integer = 0
-        Dim PB03 As Integer = 0
+        Dim lower As Integer = 0
+        Dim upper As Integer = 0
+        Dim rate As Integer = 0
 
         Dim AU11 As Integer = 0   '1/10秒
         Dim AU12 As Integer = 0   '1/10秒
@@ -848,11 +848,11 @@ Public Class Form1
 
         Try
 
-            PB01 = CInt(TB_PB1.Text)
+            lower = CInt(TB_PB1.Text)
 
-            PB02 = CInt(TB_PB2.Text)
+            upper = CInt(TB_PB2.Text)
 
-            PB03 = CInt(TB_PB3.Text)
+            rate = CInt(TB_PB3.Text)
 
             AU11 = CInt(Tx_AU1_1.Text)
 
@@ -863,11 +863,11 @@ Public Class Form1
             AU22 = CInt(Tx_AU2_2.Text)
 
 
-            Lb_PB1.Text = PB01
+            Lb_PB1.Text = lower
 
-            Lb_PB2.Text = PB02
+            Lb_PB2.Text = upper
 
-            Lb_PB3.Text = PB03
+            Lb_PB3.Text = rate
 
             Lb_AU1_1.Text = AU11
             Lb_AU1_2.Text = AU12
@@ -877,9 +877,9 @@ Public Class Form1
 
         Catch ex As Exception
 
-            PB01 = 0
-            PB02 = 50
-            PB03 = 1
+            lower = 0
+            upper = 50
+            rate = 1
 
             AU11 = 10   '1/10秒
             AU12 = 10   '1/10秒
@@ -888,17 +888,17 @@ Public Class Form1
             AU22 = 10   '1/10秒
 
 
-            TB_PB1.Text = PB01
+            TB_PB1.Text = lower
 
-            TB_PB2.Text = PB02
+            TB_PB2.Text = upper
 
-            TB_PB3.Text = PB03
+            TB_PB3.Text = rate
 
-            Lb_PB1.Text = PB01
+            Lb_PB1.Text = lower
 
-            Lb_PB2.Text = PB02
+            Lb_PB2.Text = upper
 
-            Lb_PB3.Text = PB03
+            Lb_PB3.Text = rate
 
             Tx_AU1_1.Text = AU11
             Tx_AU1_2.Text = AU12
@@ -914,31 +914,31 @@ Public Class Form1
         End Try
 
         ' An out-of-range value falls back to the same default as a parse failure.
-        If PB01 < 0 Or PB01 > 50 Then
+        If lower < 0 Or lower > 50 Then
 
 
-            PB01 = 0
-            Lb_PB1.Text = PB01
-            TB_PB1.Text = PB01
-
-        End If
-
-        If PB02 > 100 Then
-
-
-            PB02 = 50
-            Lb_PB2.Text = PB02
-            TB_PB2.Text = PB02
-
+            lower = 0
+            Lb_PB1.Text = lower
+            TB_PB1.Text = lower
 
         End If
 
-        If PB03 < 0 Or PB03 > 100 Then
+        If upper > 100 Then
 
 
-            PB03 = 1
-            Lb_PB3.Text = PB03
-            TB_PB3.Text = PB03
+            upper = 50
+            Lb_PB2.Text = upper
+            TB_PB2.Text = upper
+
+
+        End If
+
+        If rate < 0 Or rate > 100 Then
+
+
+            rate = 1
+            Lb_PB3.Text = rate
+            TB_PB3.Text = rate
 
 
         End If
@@ -954,14 +954,13 @@ Public Class Form1
     ''' </summary>
     Private Sub 加速()
 
-        ' PB01 here is a local counter that shadows the digit picture box of the same name.
-        Dim PB01 As Integer = Lb_PA2.Text
-        Dim PB11 As Integer = Lb1_a.Text
-        Dim PB21 As Integer = Lb_PB2.Text '強度上限
+        Dim delay As Integer = Lb_PA2.Text
+        Dim power As Integer = Lb1_a.Text
+        Dim upper As Integer = Lb_PB2.Text '強度上限
 
         If Lb_PB3.Text = 0 Then
 
-            If PB11 > PB21 Then
+            If power > upper Then
 
                 Lb_powS.Text = 0
 
@@ -976,10 +975,10 @@ Public Class Form1
 
             Else
 
-                PB11 = PB11 + 1
-                Lb1_a.Text = PB11
+                power = power + 1
+                Lb1_a.Text = power
 
-                If PB11 = PB21 Then
+                If power = upper Then
 
                     Lb_powS.Text = 0
                     Lb_PA2.Text = 0
@@ -1000,11 +999,11 @@ Public Class Form1
 
             ' Lb_PA2 acts as the step-delay counter here. It is written back at the end so the
             ' count carries over between ticks.
-            If Lb_PB3.Text = PB01 Then
+            If Lb_PB3.Text = delay Then
 
-                PB01 = 0
+                delay = 0
 
-                If PB11 > PB21 Then
+                If power > upper Then
 
                     Lb_powS.Text = 0
                     Lb_PA2.Text = 0
@@ -1019,10 +1018,10 @@ Public Class Form1
 
                     '強度が上限に達した時
 
-                    PB11 = PB11 + 1
-                    Lb1_a.Text = PB11
+                    power = power + 1
+                    Lb1_a.Text = power
 
-                    If PB11 = PB21 Then
+                    If power = upper Then
 
                         Lb_powS.Text = 0
                         Lb_PA2.Text = 0
@@ -1038,12 +1037,12 @@ Public Class Form1
 
             Else
 
-                PB01 = PB01 + 1
+                delay = delay + 1
 
             End If
 
 
-            Lb_PA2.Text = PB01
+            Lb_PA2.Text = delay
 
         End If
 
@@ -1056,13 +1055,13 @@ Public Class Form1
     ''' </summary>
     Private Sub 減速()
 
-        Dim PB01 As Integer = Lb_PA2.Text
-        Dim PB11 As Integer = Lb1_a.Text
-        Dim PB21 As Integer = Lb_PB1.Text
+        Dim delay As Integer = Lb_PA2.Text
+        Dim power As Integer = Lb1_a.Text
+        Dim lower As Integer = Lb_PB1.Text
 
         If Lb_PB3.Text = 0 Then
 
-            If PB11 <= PB21 Then
+            If power <= lower Then
 
                 Lb_powS.Text = 0
 
@@ -1077,10 +1076,10 @@ Public Class Form1
 
             Else
 
-                PB11 = PB11 - 1
-                Lb1_a.Text = PB11
+                power = power - 1
+                Lb1_a.Text = power
 
-                If PB11 = PB21 Then
+                If power = lower Then
 
                     Lb_powS.Text = 0
 
@@ -1099,11 +1098,11 @@ Public Class Form1
 
         Else
 
-            If Lb_PB3.Text = PB01 Then
+            If Lb_PB3.Text = delay Then
 
-                PB01 = 0
+                delay = 0
 
-                If PB11 <= PB21 Then      '最下限以下のとき
+                If power <= lower Then      '最下限以下のとき
 
 
                     Lb_powS.Text = 0
@@ -1118,10 +1117,10 @@ Public Class Form1
 
                 Else
 
-                    PB11 = PB11 - 1
-                    Lb1_a.Text = PB11
+                    power = power - 1
+                    Lb1_a.Text = power
 
-                    If PB11 = PB21 Then
+                    If power = lower Then
 
                         Lb_powS.Text = 0
                         Lb_PA2.Text = 0
@@ -1138,12 +1137,12 @@ Public Class Form1
 
             Else
 
-                PB01 = PB01 + 1
+                delay = delay + 1
 
             End If
 
 
-            Lb_PA2.Text = PB01
+            Lb_PA2.Text = delay
 
         End If
 
