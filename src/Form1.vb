@@ -369,18 +369,18 @@ Public Class Form1
     ''' </summary>
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
 
-        Dim array(30) As String
+        Dim names(30) As String
         Dim count As Integer = 0
-        Dim A1 As Integer = 0
+        Dim oldCount As Integer = 0
 
-        A1 = Lb_com1.Text
+        oldCount = Lb_com1.Text
 
         For Each portName As String In My.Computer.Ports.SerialPortNames
 
 
             Lb_com2.Text = portName
 
-            array(count) = Lb_com2.Text
+            names(count) = Lb_com2.Text
 
             count += 1
 
@@ -388,7 +388,7 @@ Public Class Form1
 
         Lb_com1.Text = count
 
-        If A1 = count Then
+        If oldCount = count Then
 
         ElseIf count = 0 Then
 
@@ -399,7 +399,7 @@ Public Class Form1
             ListBox1.Items.Clear()
 
             For i As Integer = 0 To count - 1
-                ListBox1.Items.Add(array(i))
+                ListBox1.Items.Add(names(i))
             Next
 
         End If
@@ -600,35 +600,35 @@ Public Class Form1
     ''' </summary>
     Private Sub Rx_Main(ByVal SP1Data As Integer)
 
-        Dim Rx01 As Byte = SP1Data
-        Dim A1, A2 As Integer
+        Dim rxByte As Byte = SP1Data
+        Dim sum, received As Integer
 
-        Lb_TxM.Text = Rx01
+        Lb_TxM.Text = rxByte
 
         If Lb_com4.Text = 1 Then
 
-            A1 = Lb_Tx1a.Text
-            A2 = Lb_Tx1b.Text
+            sum = Lb_Tx1a.Text
+            received = Lb_Tx1b.Text
 
-            A1 = A1 + Rx01
+            sum = sum + rxByte
 
-            A2 = A2 + 1
+            received = received + 1
 
-            If A2 = 10 Then
+            If received = 10 Then
 
-                Tx_TB2.Text = A1 & "Hz"
+                Tx_TB2.Text = sum & "Hz"
 
-                A1 = 0
-                A2 = 0
+                sum = 0
+                received = 0
 
             End If
 
-            Lb_Tx1a.Text = A1
-            Lb_Tx1b.Text = A2
+            Lb_Tx1a.Text = sum
+            Lb_Tx1b.Text = received
 
         End If
 
-        If Rx01 = 180 Then
+        If rxByte = 180 Then
 
             Lb_com4.Text = 1
 
@@ -701,12 +701,12 @@ Public Class Form1
     ''' </summary>
     Private Sub Timer4_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer4.Tick
 
-        Dim A1 As String = TrackBar1.Value.ToString
+        Dim padded As String = TrackBar1.Value.ToString
 
         Lb_TB1.Text = TrackBar1.Value
 
-        A1 = A1.PadLeft(3, "0"c)
-        Tx_TB1.Text = "バー数値 = " & A1
+        padded = padded.PadLeft(3, "0"c)
+        Tx_TB1.Text = "バー数値 = " & padded
 
     End Sub
 
@@ -1268,7 +1268,7 @@ Public Class Form1
     ''' </summary>
     Private Sub Timer5_Tick(sender As Object, e As EventArgs) Handles Timer5.Tick
 
-        Dim a16, a26, a36, a46, a56, a66 As Integer
+        Dim count As Integer
 
         '区間２
         If Lb_PF1.Text = 9 Then
@@ -1312,9 +1312,9 @@ Public Class Form1
             Else
 
                 '区間２強度up
-                a16 = Lb_PA2.Text
-                a16 = a16 + 1
-                Lb_PA2.Text = a16
+                count = Lb_PA2.Text
+                count = count + 1
+                Lb_PA2.Text = count
 
             End If
 
@@ -1344,9 +1344,9 @@ Public Class Form1
             Else
 
                 '区間２強度up
-                a26 = Lb_PA2.Text
-                a26 = a26 + 1
-                Lb_PA2.Text = a26
+                count = Lb_PA2.Text
+                count = count + 1
+                Lb_PA2.Text = count
 
             End If
 
@@ -1378,9 +1378,9 @@ Public Class Form1
 
             ElseIf Lb_MF2.Text = 2 Then
 
-                a46 = Lb_PA2.Text
-                a46 = a46 + 1
-                Lb_PA2.Text = a46
+                count = Lb_PA2.Text
+                count = count + 1
+                Lb_PA2.Text = count
 
                 If Lb_PA1_2.Text = Lb_PA2.Text Then
 
@@ -1433,9 +1433,9 @@ Public Class Form1
             Else
 
                 '区間１強度up
-                a36 = Lb_PA2.Text
-                a36 = a36 + 1
-                Lb_PA2.Text = a36
+                count = Lb_PA2.Text
+                count = count + 1
+                Lb_PA2.Text = count
 
             End If
 
@@ -1465,9 +1465,9 @@ Public Class Form1
             Else
 
                 '区間１強度up
-                a56 = Lb_PA2.Text
-                a56 = a56 + 1
-                Lb_PA2.Text = a56
+                count = Lb_PA2.Text
+                count = count + 1
+                Lb_PA2.Text = count
 
             End If
 
@@ -1495,9 +1495,9 @@ Public Class Form1
 
             ElseIf Lb_MF1.Text = 2 Then
 
-                a66 = Lb_PA2.Text
-                a66 = a66 + 1
-                Lb_PA2.Text = a66
+                count = Lb_PA2.Text
+                count = count + 1
+                Lb_PA2.Text = count
 
                 If Lb_PA1_1.Text = Lb_PA2.Text Then
 
