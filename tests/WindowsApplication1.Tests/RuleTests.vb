@@ -1,5 +1,5 @@
 ''' <summary>
-''' The rules, branches and error paths that the jobs rest on.
+''' The limits, branches and error paths that the window's features rest on.
 ''' </summary>
 Public Class RuleTests
 

@@ -1,7 +1,7 @@
 ''' <summary>
-''' One test a job of the program, through Form1 as the program joins it.
+''' One test for each thing the window does, through Form1 as the program starts it.
 ''' </summary>
-Public Class JobTests
+Public Class FeatureTests
 
     Private Shared Function Names(list As ListBox) As String()
         Return list.Items.Cast(Of Object)().Select(Function(item) list.GetItemText(item)).OrderBy(Function(name) name).ToArray()
