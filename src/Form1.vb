@@ -303,7 +303,7 @@ Public Class Form1
         ' The port name comes from Lb_com3, which is set when the list is clicked.
         If ListBox1.SelectedIndex = -1 Then
 
-            MsgBox("接続先がありません", 0, "COMポートエラー")
+            MsgBox("接続先がありません", MsgBoxStyle.OkOnly, "COMポートエラー")
 
         Else
 
