@@ -426,15 +426,15 @@ Public Class Form1
                 Try
 
                     SerialPort1.Parity = IO.Ports.Parity.None
-                    Dim aa(3) As Byte
-                    aa(0) = 250
-                    aa(1) = powData
-                    aa(2) = barData
-                    aa(3) = frByte
+                    Dim frame(3) As Byte
+                    frame(0) = 250
+                    frame(1) = powData
+                    frame(2) = barData
+                    frame(3) = frByte
 
                     ' Write errors are dropped. Timer1 or Timer5, whichever is running, sends a
                     ' fresh frame on its next tick.
-                    SerialPort1.Write(aa, 0, aa.Length)
+                    SerialPort1.Write(frame, 0, frame.Length)
 
 
                 Catch ex As Exception
@@ -656,10 +656,10 @@ Public Class Form1
             Try
 
                 SerialPort1.Parity = IO.Ports.Parity.None
-                Dim aa(0) As Byte
-                aa(0) = 251
+                Dim handshake(0) As Byte
+                handshake(0) = 251
 
-                SerialPort1.Write(aa, 0, aa.Length)
+                SerialPort1.Write(handshake, 0, handshake.Length)
 
             Catch ex As Exception
 
