@@ -62,16 +62,7 @@ Public Class Form1
 
         Timer1.Enabled = True
 
-        Pa1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/M_F.gif")
-        Pa2.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/K_F.gif")
-        Pa3.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/S_F.gif")
-        Pa4.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/G_F.gif")
-        Pa5.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/ST_F.gif")
-        Pb1.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/M_F.gif")
-        Pb2.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/K_F.gif")
-        Pb3.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/S_F.gif")
-        Pb4.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/G_F.gif")
-        Pb5.Image = System.Drawing.Image.FromFile(Application.StartupPath & "/images/ST_F.gif")
+        Call L_CLR()
 
 
     End Sub
